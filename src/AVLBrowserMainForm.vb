@@ -300,19 +300,19 @@ Public Class AVLBrowserMainForm
 	End Sub
 
 	Private Sub lnkEmail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkEmail.LinkClicked
-		Process.Start("mailto:avl.contact@mail.example")
+		Process.Start("xdg-open", "mailto:avl.contact@mail.example")
 	End Sub
 
 	Private Sub pctMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctMail.Click
-		Process.Start("mailto:avl.contact@mail.example")
+		Process.Start("xdg-open", "mailto:avl.contact@mail.example")
 	End Sub
 
 	Private Sub lnkWebPage_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkWebPage.LinkClicked
-		Process.Start("http://www.commission.example/topic/16163")
+		Process.Start("xdg-open", "http://www.commission.example/topic/16163")
 	End Sub
 
 	Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctWebPage.Click
-		Process.Start("http://www.commission.example/topic/16163")
+		Process.Start("xdg-open", "http://www.commission.example/topic/16163")
 	End Sub
 
 	Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
@@ -383,7 +383,7 @@ Public Class AVLBrowserMainForm
 
 
 	Private Sub itmStatisticsReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itmStatisticsReport.Click
-		Process.Start("ftp://ftp.documents.example/vessel_list/AVL_Statistical_Summary.pdf")
+		Process.Start("xdg-open", "ftp://ftp.documents.example/vessel_list/AVL_Statistical_Summary.pdf")
 	End Sub
 
 	Private Sub itmNationalReport_Select(ByVal sender As Object, ByVal e As System.EventArgs) Handles itmNationalReport.Select

@@ -101,6 +101,7 @@ Public Class DownloaderForm
     ''' BeginUpdate runs on its own thread so its wait loop does not hold up this Load handler.
     ''' </summary>
     Private Sub DownloaderForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SetPanelStatus(Form_Status.LOOKING_FOR_UPDATES)
         'check if there are any updates
         Dim updateThread As Thread = New Thread(New ThreadStart(AddressOf BeginUpdate))
         ' Background threads do not keep the process running after Application.Exit.
@@ -173,7 +174,7 @@ Public Class DownloaderForm
         ' nothing, but the application still exits below.
         If Uri.TryCreate(m_upd.Url, UriKind.Absolute, downloadUri) AndAlso _
             (downloadUri.Scheme = Uri.UriSchemeHttp OrElse downloadUri.Scheme = Uri.UriSchemeHttps) Then
-            System.Diagnostics.Process.Start(downloadUri.AbsoluteUri)
+            System.Diagnostics.Process.Start("xdg-open", downloadUri.AbsoluteUri)
         End If
         'exit application
         Application.Exit()
