@@ -160,17 +160,11 @@ Public Class BrowserTests
         OnOwnThread(Sub()
                         Dim Browser As AVLBrowserMainForm = OpenBrowser("marco", "rome2008")
                         Dim Shown As DataTable = Nothing
-                        Dim Tick As New System.Windows.Forms.Timer()
-                        Tick.Interval = 100
-                        AddHandler Tick.Tick, Sub()
-                                                  For Each Viewer As Common.Forms.ReportViewerForm In Application.OpenForms.OfType(Of Common.Forms.ReportViewerForm)().ToArray()
-                                                      Shown = CType(Viewer.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable)
-                                                      Viewer.Close()
-                                                  Next
-                                              End Sub
-                        Tick.Start()
-                        Browser.itmNationalReport.PerformClick()
-                        Tick.Stop()
+                        Handling(Of Common.Forms.ReportViewerForm)(Sub(Viewer)
+                                                                       Shown = CType(Viewer.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable)
+                                                                       Viewer.Close()
+                                                                   End Sub,
+                                                                   Sub() Browser.itmNationalReport.PerformClick())
                         Assert.IsType(Of rptNationalReport)(Shown)
                         Assert.Equal(New String() {"MARE NOSTRUM ITA Authorised", "STELLA MARIS ITA Authorisation expired"}, _
                                      Shown.Rows.Cast(Of DataRow).Select(Function(Row) Row("VesselName") & " " & Row("FlagCountry") & " " & Row("Status")).OrderBy(Function(Line) Line).ToArray())

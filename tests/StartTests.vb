@@ -11,19 +11,13 @@ Public Class StartTests
         ' No's Application.Exit ends every later message loop of its thread, so Yes runs on another.
         OnOwnThread(Sub()
                         Dim Seen As DownloaderForm = Nothing
-                        Dim Tick As New System.Windows.Forms.Timer()
-                        Tick.Interval = 100
-                        AddHandler Tick.Tick, Sub()
-                                                  For Each Downloader As DownloaderForm In Application.OpenForms.OfType(Of DownloaderForm)().ToArray()
-                                                      If Downloader.lblVersionNumber.Text <> "- - -" Then
-                                                          Seen = Downloader
-                                                          Downloader.btnExit.PerformClick()
-                                                      End If
-                                                  Next
-                                              End Sub
-                        Tick.Start()
-                        Answering(DialogResult.Yes, AddressOf MainModule.Main)
-                        Tick.Stop()
+                        Handling(Of DownloaderForm)(Sub(Downloader)
+                                                        If Downloader.lblVersionNumber.Text <> "- - -" Then
+                                                            Seen = Downloader
+                                                            Downloader.btnExit.PerformClick()
+                                                        End If
+                                                    End Sub,
+                                    Sub() Answering(DialogResult.Yes, AddressOf MainModule.Main))
                         Assert.NotNull(Seen)
                     End Sub)
     End Sub

@@ -30,18 +30,14 @@ Friend Module UI
     End Sub
 
     ''' <summary>
-    ''' Answers each message box that Action opens with Answer; returns their captions.
+    ''' Runs Action while a timer hands each open form of type T to OnForm, as a user would see it.
     ''' </summary>
-    Public Function Answering(ByVal Answer As DialogResult, ByVal Action As Action) As List(Of String)
-        Dim Captions As New List(Of String)
+    Public Sub Handling(Of T As Form)(ByVal OnForm As Action(Of T), ByVal Action As Action)
         Dim Tick As New System.Windows.Forms.Timer()
         Tick.Interval = 100
         AddHandler Tick.Tick, Sub()
-                                  For Each Box As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                      If Box.GetType().Name = "MessageBoxForm" AndAlso Box.DialogResult = DialogResult.None Then
-                                          Captions.Add(Box.Text)
-                                          Box.DialogResult = Answer
-                                      End If
+                                  For Each Open As T In Application.OpenForms.OfType(Of T)().ToArray()
+                                      OnForm(Open)
                                   Next
                               End Sub
         Tick.Start()
@@ -51,6 +47,19 @@ Friend Module UI
             Tick.Stop()
             Tick.Dispose()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Answers each message box that Action opens with Answer; returns their captions.
+    ''' </summary>
+    Public Function Answering(ByVal Answer As DialogResult, ByVal Action As Action) As List(Of String)
+        Dim Captions As New List(Of String)
+        Handling(Of Form)(Sub(Box)
+                              If Box.GetType().Name = "MessageBoxForm" AndAlso Box.DialogResult = DialogResult.None Then
+                                  Captions.Add(Box.Text)
+                                  Box.DialogResult = Answer
+                              End If
+                          End Sub, Action)
         Return Captions
     End Function
 
