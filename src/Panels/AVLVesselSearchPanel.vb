@@ -40,27 +40,25 @@ Namespace Panels
             Filters.Columns.Add("Criterion")
             Filters.Columns.Add("Value")
             Dim Terms As New List(Of String)
-            If txtVesselName.Text.Trim() <> "" Then
-                Terms.Add("VesselName LIKE '%" & Quote(txtVesselName.Text.Trim()) & "%'")
-                Filters.Rows.Add("Vessel name contains", txtVesselName.Text.Trim())
-            End If
-            If txtFlagCountry.Text.Trim() <> "" Then
-                Terms.Add("FlagCountry = '" & Quote(txtFlagCountry.Text.Trim()) & "'")
-                Filters.Rows.Add("Flag country", txtFlagCountry.Text.Trim())
-            End If
-            If txtRadioCallSign.Text.Trim() <> "" Then
-                Terms.Add("RadioCallSign = '" & Quote(txtRadioCallSign.Text.Trim()) & "'")
-                Filters.Rows.Add("Radio call sign", txtRadioCallSign.Text.Trim())
-            End If
+            AddCriterion(Terms, Filters, "Vessel name contains", txtVesselName, "VesselName LIKE '%{0}%'")
+            AddCriterion(Terms, Filters, "Flag country", txtFlagCountry, "FlagCountry = '{0}'")
+            AddCriterion(Terms, Filters, "Radio call sign", txtRadioCallSign, "RadioCallSign = '{0}'")
             If Terms.Count = 0 Then
                 Filters.Rows.Add("All vessels", "")
             End If
             RaiseEvent RequestVesselSearch(String.Join(" AND ", Terms.ToArray()), m_DAL.m_AVLds, Filters)
         End Sub
 
-        Private Shared Function Quote(ByVal Value As String) As String
-            Return Value.Replace("'", "''")
-        End Function
+        ''' <summary>
+        ''' Adds the field's value, if any, to the condition (quoted, quotes doubled) and to the filters.
+        ''' </summary>
+        Private Shared Sub AddCriterion(ByVal Terms As List(Of String), ByVal Filters As DataTable, ByVal Criterion As String, ByVal Field As TextBox, ByVal Term As String)
+            Dim Value As String = Field.Text.Trim()
+            If Value <> "" Then
+                Terms.Add(String.Format(Term, Value.Replace("'", "''")))
+                Filters.Rows.Add(Criterion, Value)
+            End If
+        End Sub
 
     End Class
 

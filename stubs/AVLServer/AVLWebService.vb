@@ -40,13 +40,15 @@ Public Class AVLWebService
     Public Function GetAVLUpdates(ByVal Version As String) As AVL_Update
         Dim Newest As AVL_Update = Nothing
         Dim AnyCompulsory As Boolean = False
+        Dim CallerVersion As New Version(Version)
         For Each Row As DataRow In LoadData().Tables("Update").Rows
-            If New Version(Row("VersionNumber")) > New Version(Version) Then
+            Dim RowVersion As New Version(Row("VersionNumber"))
+            If RowVersion > CallerVersion Then
                 AnyCompulsory = AnyCompulsory Or Boolean.Parse(Row("IsCompulsory"))
-                If Newest Is Nothing OrElse New Version(Row("VersionNumber")) > New Version(Newest.VersionNumber) Then
+                If Newest Is Nothing OrElse RowVersion > New Version(Newest.VersionNumber) Then
                     Newest = New AVL_Update()
                     Newest.VersionNumber = Row("VersionNumber")
-                    Newest.SubmissionDate = Date.ParseExact(Row("SubmissionDate"), "yyyy-MM-dd", CultureInfo.InvariantCulture)
+                    Newest.SubmissionDate = ParseDate(Row("SubmissionDate"))
                     Newest.TitleEng = Row("TitleEng")
                     Newest.Url = Row("Url")
                 End If
@@ -82,8 +84,8 @@ Public Class AVLWebService
         For Each Row As DataRow In Vessels.Rows
             If Row("FlagCountry").Equals(CountryCode) Then
                 Dim Target As DataRow = Report.Rows.Add(Row.ItemArray)
-                Dim AuthorisedFrom As Date = Date.ParseExact(Row("AuthorisedFrom"), "yyyy-MM-dd", CultureInfo.InvariantCulture)
-                Dim AuthorisedTo As Date = Date.ParseExact(Row("AuthorisedTo"), "yyyy-MM-dd", CultureInfo.InvariantCulture)
+                Dim AuthorisedFrom As Date = ParseDate(Row("AuthorisedFrom"))
+                Dim AuthorisedTo As Date = ParseDate(Row("AuthorisedTo"))
                 If Date.Today < AuthorisedFrom Then
                     Target("Status") = "Not yet authorised"
                 ElseIf Date.Today > AuthorisedTo Then
@@ -94,6 +96,13 @@ Public Class AVLWebService
             End If
         Next
         Return Wrap(Report)
+    End Function
+
+    ''' <summary>
+    ''' A date of the data file, written yyyy-MM-dd.
+    ''' </summary>
+    Private Shared Function ParseDate(ByVal Value As String) As Date
+        Return Date.ParseExact(Value, "yyyy-MM-dd", CultureInfo.InvariantCulture)
     End Function
 
     Private Shared Function Wrap(ByVal Table As DataTable) As DataSet

@@ -12,6 +12,7 @@ Namespace ELVONIA_SERVER
     Public Class AVLWebService
         Inherits SoapHttpClientProtocol
 
+        ' Read before any proxy is built: under Mono, building one in a secondary AppDomain empties AppSettings.
         Private Shared ReadOnly m_Url As String = System.Configuration.ConfigurationManager.AppSettings("ELVONIA_SERVER.AVLWebService")
 
         Public Sub New()
