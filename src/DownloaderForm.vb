@@ -58,7 +58,7 @@ Public Class DownloaderForm
     <System.STAThreadAttribute()> _
     Private Sub BeginUpdate()
         'Disable Buttons
-        rpButtons.Enabled = False
+        Me.Invoke(New MethodInvoker(Sub() rpButtons.Enabled = False))
 
 
         'Create thread which will execute the WebMethod synchronously.
@@ -73,28 +73,31 @@ Public Class DownloaderForm
         'wait for search to be completed before releasing more forms.
         While _SearchFinished = False
         End While
-        rpButtons.Enabled = True
+        ' What follows changes the form and raises RunAVLRequested, so it runs on the form's thread.
+        Me.Invoke(New MethodInvoker(Sub()
+            rpButtons.Enabled = True
 
-        'Check if update was found
-        If Not m_upd Is Nothing Then
-            'update was found
-            'check if update is compulsory or not
-            If m_upd.IsCompulsory = True Then
-                ' Compulsory updates disable Continue and its label, leaving only Download or
-                ' Exit.
-                SetPanelStatus(Form_Status.UPDATE_COMPULSORY)
+            'Check if update was found
+            If Not m_upd Is Nothing Then
+                'update was found
+                'check if update is compulsory or not
+                If m_upd.IsCompulsory = True Then
+                    ' Compulsory updates disable Continue and its label, leaving only Download or
+                    ' Exit.
+                    SetPanelStatus(Form_Status.UPDATE_COMPULSORY)
+                Else
+                    SetPanelStatus(Form_Status.UPDATE_FOUND)
+                End If
+                lblCompulsory.Text = IIf(m_upd.IsCompulsory = True, "Yes", "No")
+                lblTitle.Text = m_upd.TitleEng
+                lblVersionNumber.Text = m_upd.VersionNumber
+                lblSubmissionDate.Text = m_upd.SubmissionDate
+                pnlWarning.Visible = m_upd.IsCompulsory
             Else
-                SetPanelStatus(Form_Status.UPDATE_FOUND)
+                'update not found
+                RaiseEvent RunAVLRequested()
             End If
-            lblCompulsory.Text = IIf(m_upd.IsCompulsory = True, "Yes", "No")
-            lblTitle.Text = m_upd.TitleEng
-            lblVersionNumber.Text = m_upd.VersionNumber
-            lblSubmissionDate.Text = m_upd.SubmissionDate
-            pnlWarning.Visible = m_upd.IsCompulsory
-        Else
-            'update not found
-            RaiseEvent RunAVLRequested()
-        End If
+        End Sub))
     End Sub
 
     ''' <summary>
@@ -126,7 +129,7 @@ Public Class DownloaderForm
             ''check if there are new updates available online
             m_upd = m_DAL.GetAVLUpdates(VERSION)
         Catch ex As Exception
-            MsgBox(ex.Message)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox(ex.Message)))
         End Try
 
         'End of search

@@ -24,6 +24,8 @@ Friend Module UI
                                      End Try
                                  End Sub)
         Worker.SetApartmentState(ApartmentState.STA)
+        ' As Sub Main sets it for the program's own thread.
+        Worker.CurrentCulture = New Globalization.CultureInfo("en-GB")
         Worker.Start()
         Worker.Join()
         If Not Failure Is Nothing Then Throw New Exception(Failure.Message, Failure)

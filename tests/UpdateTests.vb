@@ -3,12 +3,15 @@ Public Class UpdateTests
     Private Shared Function CheckUpdates(ByVal Version As String, ByRef RunRequested As Boolean) As DownloaderForm
         Dim Downloader As New DownloaderForm(Version)
         Dim Requested As Boolean = False
-        AddHandler Downloader.RunAVLRequested, Sub() Requested = True
+        Dim OffFormThread As Boolean = False
+        AddHandler Downloader.RunAVLRequested, Sub()
+                                                   Requested = True
+                                                   OffFormThread = OffFormThread OrElse Downloader.InvokeRequired
+                                               End Sub
+        AddHandler Downloader.lblVersionNumber.TextChanged, Sub() OffFormThread = OffFormThread OrElse Downloader.InvokeRequired
         Downloader.Show()
         WaitFor(Function() Requested OrElse Downloader.lblVersionNumber.Text <> "- - -")
-        ' BeginUpdate sets the warning after the labels, on its own thread.
-        Threading.Thread.Sleep(500)
-        Application.DoEvents()
+        Assert.False(OffFormThread, "the result of the check reached the form off its own thread")
         RunRequested = Requested
         Return Downloader
     End Function
@@ -53,6 +56,33 @@ Public Class UpdateTests
                         Dim Downloader As DownloaderForm = CheckUpdates("08.11.14", RunRequested)
                         Assert.True(RunRequested)
                         Assert.Equal("- - -", Downloader.lblVersionNumber.Text)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableService_ShowsTheErrorOnTheFormThreadThenRequestsTheBrowser()
+        OnOwnThread(Sub()
+                        Dim Downloader As New DownloaderForm("08.09.26")
+                        Dim Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                        Dim DAL As Object = GetType(DownloaderForm).GetField("m_DAL", Flags).GetValue(Downloader)
+                        ' A port where nothing listens, as when the connection is down.
+                        GetType(DataAccessLayer).GetField("m_Service", Flags).GetValue(DAL).Url = "http://127.0.0.1:1/AVLWebService.asmx"
+                        Dim Requested As Boolean = False
+                        AddHandler Downloader.RunAVLRequested, Sub() Requested = True
+                        Dim Boxes As Integer = 0
+                        Dim BoxOffFormThread As Boolean = False
+                        Handling(Of Form)(Sub(Box)
+                                              If Box.GetType().Name = "MessageBoxForm" AndAlso Box.DialogResult = DialogResult.None Then
+                                                  Boxes += 1
+                                                  BoxOffFormThread = BoxOffFormThread OrElse Box.InvokeRequired
+                                                  Box.DialogResult = DialogResult.OK
+                                              End If
+                                          End Sub, Sub()
+                                                       Downloader.Show()
+                                                       WaitFor(Function() Requested)
+                                                   End Sub)
+                        Assert.Equal(1, Boxes)
+                        Assert.False(BoxOffFormThread, "the error was shown off the form's thread")
                     End Sub)
     End Sub
 
