@@ -52,16 +52,22 @@ Friend Module UI
     End Sub
 
     ''' <summary>
-    ''' Answers each message box that Action opens with Answer; returns their captions.
+    ''' Answers each message box that Action opens with Answer; returns their captions. Fails when a
+    ''' box was shown off the thread that runs Action, where Mono leaves it unpainted. Mono may run the
+    ''' timer on that other thread's message loop, so the thread of the tick counts as well.
     ''' </summary>
     Public Function Answering(ByVal Answer As DialogResult, ByVal Action As Action) As List(Of String)
         Dim Captions As New List(Of String)
+        Dim ActionThread As Thread = Thread.CurrentThread
+        Dim BoxOffThread As Boolean = False
         Handling(Of Form)(Sub(Box)
                               If Box.GetType().Name = "MessageBoxForm" AndAlso Box.DialogResult = DialogResult.None Then
                                   Captions.Add(Box.Text)
+                                  BoxOffThread = BoxOffThread OrElse Box.InvokeRequired OrElse Thread.CurrentThread IsNot ActionThread
                                   Box.DialogResult = Answer
                               End If
                           End Sub, Action)
+        Assert.False(BoxOffThread, "a message box was shown off the form's thread")
         Return Captions
     End Function
 

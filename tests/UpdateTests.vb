@@ -69,20 +69,10 @@ Public Class UpdateTests
                         GetType(DataAccessLayer).GetField("m_Service", Flags).GetValue(DAL).Url = "http://127.0.0.1:1/AVLWebService.asmx"
                         Dim Requested As Boolean = False
                         AddHandler Downloader.RunAVLRequested, Sub() Requested = True
-                        Dim Boxes As Integer = 0
-                        Dim BoxOffFormThread As Boolean = False
-                        Handling(Of Form)(Sub(Box)
-                                              If Box.GetType().Name = "MessageBoxForm" AndAlso Box.DialogResult = DialogResult.None Then
-                                                  Boxes += 1
-                                                  BoxOffFormThread = BoxOffFormThread OrElse Box.InvokeRequired
-                                                  Box.DialogResult = DialogResult.OK
-                                              End If
-                                          End Sub, Sub()
-                                                       Downloader.Show()
-                                                       WaitFor(Function() Requested)
-                                                   End Sub)
-                        Assert.Equal(1, Boxes)
-                        Assert.False(BoxOffFormThread, "the error was shown off the form's thread")
+                        Assert.Single(Answering(DialogResult.OK, Sub()
+                                                                     Downloader.Show()
+                                                                     WaitFor(Function() Requested)
+                                                                 End Sub))
                     End Sub)
     End Sub
 
