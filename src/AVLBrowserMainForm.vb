@@ -85,7 +85,7 @@ Public Class AVLBrowserMainForm
 
 #End Region
 
-	Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub AVLBrowserMainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 	End Sub
 
@@ -272,7 +272,7 @@ Public Class AVLBrowserMainForm
 
 #End Region
 
-	Private Sub VrButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogout.Click
+	Private Sub btnLogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogout.Click
 		LogOut()
 	End Sub
 
@@ -284,7 +284,7 @@ Public Class AVLBrowserMainForm
 
 	End Sub
 
-	Private Sub VrButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+	Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 		If MsgBox("Are you sure you want to close the ELVONIA Authorised Vessels List Browser?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Please confirm Exit") = MsgBoxResult.Yes Then
 			m_DAL.LogOut()
 			m_AuthUser = Nothing
@@ -295,7 +295,7 @@ Public Class AVLBrowserMainForm
 		End If
 	End Sub
 
-	Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlNavigation.Paint
+	Private Sub pnlNavigation_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlNavigation.Paint
 
 	End Sub
 
@@ -311,7 +311,7 @@ Public Class AVLBrowserMainForm
 		Process.Start("xdg-open", "http://www.commission.example/topic/16163")
 	End Sub
 
-	Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctWebPage.Click
+	Private Sub pctWebPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pctWebPage.Click
 		Process.Start("xdg-open", "http://www.commission.example/topic/16163")
 	End Sub
 

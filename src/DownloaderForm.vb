@@ -138,7 +138,7 @@ Public Class DownloaderForm
 
     End Sub
 
-    Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlLoading.Paint
+    Private Sub pnlLoading_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlLoading.Paint
 
     End Sub
 
@@ -164,7 +164,7 @@ Public Class DownloaderForm
         End Select
     End Sub
 
-    Private Sub VrButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         'exit button
         Application.Exit()
     End Sub
