@@ -80,7 +80,7 @@ Public Class AVLBrowserMainForm
 
     ' Displays a popup.
     Protected Sub ShowPopup(ByVal Title As String, ByVal Text As String, ByVal TargetControl As Control, ByVal Alignment As PopUpAlign, ByVal PopupIcon As BaloonIcon)
-        popUp.PopUp(Title, Text, TargetControl, Alignment, "Shell32.dll", CType(PopupIcon, Byte), CType(0, HerrLucifer.IconSize), 1, 5, 250, 0)
+        popUp.PopUp(Title, Text, TargetControl, Alignment, "Shell32.dll", PopupIcon, CType(0, HerrLucifer.IconSize), 1, 5, 250, 0)
     End Sub
 
 #End Region
@@ -368,7 +368,7 @@ Public Class AVLBrowserMainForm
 			itmNationalReport.Enabled = m_DAL.CurrentUser.IdUserType.Equals(ELVONIA_SERVER.RootUserTypes.NATIONAL_REP)
 			' Cursor.Position is in screen coordinates, and Show expects coordinates relative to
 			' the form, hence PointToClient.
-			.Show(Me, PointToClient(New Point(Cursor.Position.X, Cursor.Position.Y)))
+			.Show(Me, PointToClient(Cursor.Position))
 		End With
 	End Sub
 

@@ -25,8 +25,8 @@ Module MainModule
             If Processes.Length > 1 Then
                 MessageBox.Show("The ELVONIA AVL Browser Tool is already running", "ELVONIA AVL Browser", MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Else
-				' 36 is Yes/No buttons with the question icon; any answer but Yes exits.
-				If (MsgBox(msg, 36, "Important!") = MsgBoxResult.Yes) Then
+				' Any answer but Yes exits.
+				If (MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Important!") = MsgBoxResult.Yes) Then
 
 					' Runs the downloader at most once, then the browser only if it was requested;
 					' closing the downloader otherwise ends the loop.
